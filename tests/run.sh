@@ -1,0 +1,13 @@
+#!/usr/bin/env bash
+# Installs what the tests need, builds everything and runs all tests under Mono, inside Xvfb.
+set -euo pipefail
+cd "$(dirname "$0")/.."
+apt-get update -qq
+DEBIAN_FRONTEND=noninteractive apt-get install -y -qq mono-complete xvfb xauth >/dev/null
+dotnet build tests/FlashPlayer.Tests.vbproj
+packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
+status=0
+MONO_IOMAP=all xvfb-run -a mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
+  tests/bin/Debug/net48/FlashPlayer.Tests.dll -parallel none | tee tests/bin/result.txt || status=$?
+awk -F'[:,] *' '/Total:/ { print $2 - $4 - $6 " passed, " $4 + $6 " failed" }' tests/bin/result.txt
+exit $status
