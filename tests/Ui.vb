@@ -24,3 +24,51 @@ Friend Module Ui
         Return text
     End Function
 End Module
+
+' Each test starts on new default forms and leaves no folders, windows or saved folder behind.
+Public MustInherit Class FormTest
+    Implements IDisposable
+
+    Private ReadOnly folders As New List(Of String)
+
+    ' A new folder holding empty files of these names.
+    Protected Function NewFolder(ByVal ParamArray names As String()) As String
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        For Each name As String In names
+            IO.File.WriteAllText(IO.Path.Combine(folder, name), "")
+        Next
+        folders.Add(folder)
+        Return folder
+    End Function
+
+    Protected Shared Sub Pick(ByVal list As Object, ByVal entry As String)
+        list.SelectedIndex = list.Items.IndexOf(entry)
+    End Sub
+
+    ' The form's control of that name.
+    Protected Shared Function Find(ByVal form As Form, ByVal name As String) As Object
+        Return form.Controls(name)
+    End Function
+
+    ' Goes to the folder in the form's lists as a user does: the drive, then each folder on the way.
+    Protected Shared Sub Browse(ByVal form As Form, ByVal folder As String)
+        Pick(Find(form, "DriveListBox1"), "/")
+        For Each name As String In folder.Split(New Char() {"/"c}, StringSplitOptions.RemoveEmptyEntries)
+            Pick(Find(form, "DirListBox1"), name)
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            f.Dispose()
+        Next
+        Forms.Form1 = Nothing
+        Forms.Form2 = Nothing
+        Forms.Form6 = Nothing
+        Forms.Form7 = Nothing
+        For Each folder As String In folders.Concat({"/urlmedia.txt", "/urlmedia2.txt"})
+            If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True) Else IO.File.Delete(folder)
+        Next
+    End Sub
+End Class
