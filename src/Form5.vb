@@ -19,7 +19,7 @@ Public Class Form5
 
             SMTP.Port = 587
 
-            SMTP.Host = "mail.gmx.com"
+            SMTP.Host = If(Environment.GetEnvironmentVariable("SMTP_HOST"), "mail.gmx.com")
 
             Mesaj = New MailMessage
 
