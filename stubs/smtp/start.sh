@@ -6,7 +6,9 @@ set -euo pipefail
 here=$(cd "$(dirname "$0")" && pwd)
 [ -f "$here/cert.pem" ] || openssl req -x509 -newkey rsa:2048 -nodes -days 3650 -subj /CN=localhost \
   -keyout "$here/key.pem" -out "$here/cert.pem" 2>/dev/null
-cert-sync --quiet --user "$here/cert.pem"
+# cert-sync drops a trusted certificate that this one replaces only after adding this one, and
+# so loses both: a second pass adds it again.
+for _ in 1 2; do cert-sync --quiet --user "$here/cert.pem"; done
 dotnet build -v q -nologo "$here/MailServer.vbproj"
 OPENSSL_CONF="$here/openssl.cnf" nohup dotnet "$here/bin/Debug/net10.0/MailServer.dll" \
   "$here/cert.pem" "$here/key.pem" "${MAIL_LOG:-$here/received.txt}" > "$here/server.log" 2>&1 &
