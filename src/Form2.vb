@@ -44,7 +44,8 @@ Public Class Form2
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.Fixed3D
 
                 Me.Size = New Size(915, 692)
-                fplayer2.Size = New Size(908, 604)
+                fplayer2.Size = New Size(908, 617)
+                Me.TopMost = False
 
     End Sub
 
@@ -73,6 +74,7 @@ Public Class Form2
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.Fixed3D
         Me.Size = New Size(915, 692)
         fplayer2.Size = New Size(908, 617)
+        Me.TopMost = False
 
     End Sub
 

@@ -8,31 +8,32 @@ Public Class Form5
     
 
         Try
-            Dim SMTP As New SmtpClient
+            Using SMTP As New SmtpClient
 
-            Dim Mesaj As New MailMessage
+                Dim Mesaj As New MailMessage
 
-            SMTP.Credentials = New Net.NetworkCredential("sender@mail.example", "YOUR_SMTP_PASSWORD")
+                SMTP.Credentials = New Net.NetworkCredential("sender@mail.example", "YOUR_SMTP_PASSWORD")
 
-            ' EnableSsl on port 587 upgrades the connection with STARTTLS.
-            SMTP.EnableSsl = True
+                ' EnableSsl on port 587 upgrades the connection with STARTTLS.
+                SMTP.EnableSsl = True
 
-            SMTP.Port = 587
+                SMTP.Port = 587
 
-            SMTP.Host = If(Environment.GetEnvironmentVariable("SMTP_HOST"), "mail.gmx.com")
+                SMTP.Host = If(Environment.GetEnvironmentVariable("SMTP_HOST"), "mail.gmx.com")
 
-            Mesaj = New MailMessage
+                Mesaj = New MailMessage
 
-            Mesaj.From = New MailAddress("sender@mail.example")
+                Mesaj.From = New MailAddress("sender@mail.example")
 
-            Mesaj.To.Add("owner@mail.example")
+                Mesaj.To.Add("owner@mail.example")
 
-            Mesaj.Subject = "DordaVio"
+                Mesaj.Subject = "DordaVio"
 
-            ' The typed text goes in unchecked, so an empty box still sends a mail.
-            Mesaj.Body = TextBox1.Text & "kayıt olmuştur"
+                ' The typed text goes in unchecked, so an empty box still sends a mail.
+                Mesaj.Body = TextBox1.Text & "kayıt olmuştur"
            
-            SMTP.Send(Mesaj)
+                SMTP.Send(Mesaj)
+            End Using
 
             MsgBox("mail alındı")
 

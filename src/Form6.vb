@@ -3,27 +3,31 @@ Imports System.IO
 Public Class Form6
 
     Private Sub Form6_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        If File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.System) & "/urlmedia.txt") Then
+        If File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "/urlmedia.txt") Then
         Else
             Exit Sub
         End If
 
-        Dim Fs2 As New FileStream(Environment.GetFolderPath(Environment.SpecialFolder.System) & "/urlmedia.txt", FileMode.Open)
-        Dim Sr2 As New StreamReader(Fs2)
-        Dim Temp As String
-        Dim SayId2 As Integer
-        While Sr2.Peek <> -1
-            SayId2 = SayId2 + 1
-            If SayId2 = 1 Then
-                Temp = Sr2.ReadLine
-                DriveListBox1.Drive = Temp
-            Else
-                Temp = Sr2.ReadLine
-                DirListBox1.Path = Temp
-            End If
-        End While
-        FileListBox1.Path = DirListBox1.Path
-        Sr2.Close()
+        Try
+            Dim Fs2 As New FileStream(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "/urlmedia.txt", FileMode.Open)
+            Using Sr2 As New StreamReader(Fs2)
+                Dim Temp As String
+                Dim SayId2 As Integer
+                While Sr2.Peek <> -1
+                    SayId2 = SayId2 + 1
+                    If SayId2 = 1 Then
+                        Temp = Sr2.ReadLine
+                        DriveListBox1.Drive = Temp
+                    Else
+                        Temp = Sr2.ReadLine
+                        DirListBox1.Path = Temp
+                    End If
+                End While
+                FileListBox1.Path = DirListBox1.Path
+            End Using
+        Catch ex As IOException
+            ' The saved folder or its drive is gone: the lists stay as they are.
+        End Try
     End Sub
 
     Private Sub DirListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DirListBox1.SelectedIndexChanged
@@ -46,7 +50,8 @@ Public Class Form6
     
    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
-        Dim Fs As New FileStream(Environment.GetFolderPath(Environment.SpecialFolder.System) & "/urlmedia.txt", FileMode.Create)
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData))
+        Dim Fs As New FileStream(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "/urlmedia.txt", FileMode.Create)
         Dim Sw As New StreamWriter(Fs)
 
         Sw.WriteLine(DriveListBox1.Drive)
@@ -56,26 +61,30 @@ Public Class Form6
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        If File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.System) & "/urlmedia.txt") Then
+        If File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "/urlmedia.txt") Then
         Else
             Exit Sub
         End If
 
-        Dim Fs2 As New FileStream(Environment.GetFolderPath(Environment.SpecialFolder.System) & "/urlmedia.txt", FileMode.Open)
-        Dim Sr2 As New StreamReader(Fs2)
-        Dim Temp As String
-        Dim SayId2 As Integer
-        While Sr2.Peek <> -1
-            SayId2 = SayId2 + 1
-            If SayId2 = 1 Then
-                Temp = Sr2.ReadLine
-                DriveListBox1.Drive = Temp
-            Else
-                Temp = Sr2.ReadLine
-                DirListBox1.Path = Temp
-            End If
-        End While
-        FileListBox1.Path = DirListBox1.Path
-        Sr2.Close()
+        Try
+            Dim Fs2 As New FileStream(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "/urlmedia.txt", FileMode.Open)
+            Using Sr2 As New StreamReader(Fs2)
+                Dim Temp As String
+                Dim SayId2 As Integer
+                While Sr2.Peek <> -1
+                    SayId2 = SayId2 + 1
+                    If SayId2 = 1 Then
+                        Temp = Sr2.ReadLine
+                        DriveListBox1.Drive = Temp
+                    Else
+                        Temp = Sr2.ReadLine
+                        DirListBox1.Path = Temp
+                    End If
+                End While
+                FileListBox1.Path = DirListBox1.Path
+            End Using
+        Catch ex As IOException
+            ' The saved folder or its drive is gone: the lists stay as they are.
+        End Try
     End Sub
 End Class

@@ -9,7 +9,7 @@ Public Class Form7
     Private Sub FileListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileListBox1.SelectedIndexChanged
         Form2.Close()
 
-        Dim dpsX As String = Microsoft.VisualBasic.Right((FileListBox1.Path & "/" & FileListBox1.FileName), "3")
+        Dim dpsX As String = LCase(Microsoft.VisualBasic.Right((FileListBox1.Path & "/" & FileListBox1.FileName), "3"))
         If dpsX = "" Then
         ElseIf dpsX = "swf" Or dpsX = "dcr" Then
             Form1.P1.Visible = False
@@ -23,7 +23,7 @@ Public Class Form7
             Form2.Show()
             Form1.P1.Visible = False
             Dim playerx As String = Application.StartupPath & "\player.swf"
-            Form2.fplayer2.FlashVars = ("file=" & FileListBox1.Path) + "/" + FileListBox1.FileName + "&skin=dangdang.swf&autostart=true&allowfullscreen=true"
+            Form2.fplayer2.FlashVars = "file=" & Uri.EscapeDataString(FileListBox1.Path & "/" & FileListBox1.FileName) + "&skin=dangdang.swf&autostart=true&allowfullscreen=true"
 
             Form2.fplayer2.LoadMovie(0, playerx)
         End If
@@ -39,55 +39,64 @@ Public Class Form7
     End Sub
 
     Private Sub Form7_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        If File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.System) & "/urlmedia2.txt") Then
+        If File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "/urlmedia2.txt") Then
         Else
             Exit Sub
         End If
 
-        Dim Fs2 As New FileStream(Environment.GetFolderPath(Environment.SpecialFolder.System) & "/urlmedia2.txt", FileMode.Open)
-        Dim Sr2 As New StreamReader(Fs2)
-        Dim Temp As String
-        Dim SayId2 As Integer
-        While Sr2.Peek <> -1
-            SayId2 = SayId2 + 1
-            If SayId2 = 1 Then
-                Temp = Sr2.ReadLine
-                DriveListBox1.Drive = Temp
-            Else
-                Temp = Sr2.ReadLine
-                DirListBox1.Path = Temp
-            End If
-        End While
-        FileListBox1.Path = DirListBox1.Path
-        Sr2.Close()
+        Try
+            Dim Fs2 As New FileStream(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "/urlmedia2.txt", FileMode.Open)
+            Using Sr2 As New StreamReader(Fs2)
+                Dim Temp As String
+                Dim SayId2 As Integer
+                While Sr2.Peek <> -1
+                    SayId2 = SayId2 + 1
+                    If SayId2 = 1 Then
+                        Temp = Sr2.ReadLine
+                        DriveListBox1.Drive = Temp
+                    Else
+                        Temp = Sr2.ReadLine
+                        DirListBox1.Path = Temp
+                    End If
+                End While
+                FileListBox1.Path = DirListBox1.Path
+            End Using
+        Catch ex As IOException
+            ' The saved folder or its drive is gone: the lists stay as they are.
+        End Try
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        If File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.System) & "/urlmedia2.txt") Then
+        If File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "/urlmedia2.txt") Then
         Else
             Exit Sub
         End If
 
-        Dim Fs2 As New FileStream(Environment.GetFolderPath(Environment.SpecialFolder.System) & "/urlmedia2.txt", FileMode.Open)
-        Dim Sr2 As New StreamReader(Fs2)
-        Dim Temp As String
-        Dim SayId2 As Integer
-        While Sr2.Peek <> -1
-            SayId2 = SayId2 + 1
-            If SayId2 = 1 Then
-                Temp = Sr2.ReadLine
-                DriveListBox1.Drive = Temp
-            Else
-                Temp = Sr2.ReadLine
-                DirListBox1.Path = Temp
-            End If
-        End While
-        FileListBox1.Path = DirListBox1.Path
-        Sr2.Close()
+        Try
+            Dim Fs2 As New FileStream(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "/urlmedia2.txt", FileMode.Open)
+            Using Sr2 As New StreamReader(Fs2)
+                Dim Temp As String
+                Dim SayId2 As Integer
+                While Sr2.Peek <> -1
+                    SayId2 = SayId2 + 1
+                    If SayId2 = 1 Then
+                        Temp = Sr2.ReadLine
+                        DriveListBox1.Drive = Temp
+                    Else
+                        Temp = Sr2.ReadLine
+                        DirListBox1.Path = Temp
+                    End If
+                End While
+                FileListBox1.Path = DirListBox1.Path
+            End Using
+        Catch ex As IOException
+            ' The saved folder or its drive is gone: the lists stay as they are.
+        End Try
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim Fs As New FileStream(Environment.GetFolderPath(Environment.SpecialFolder.System) & "/urlmedia2.txt", FileMode.Create)
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData))
+        Dim Fs As New FileStream(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "/urlmedia2.txt", FileMode.Create)
         Dim Sw As New StreamWriter(Fs)
 
         Sw.WriteLine(DriveListBox1.Drive)

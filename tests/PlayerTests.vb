@@ -31,7 +31,7 @@ Public Class PlayerTests
         Assert.True(first.IsDisposed)
         Assert.Same(Forms.Form2, Application.OpenForms.OfType(Of Global.FlashPlayer.Form2)().Single())
         Assert.Equal(Application.StartupPath & "\player.swf", Forms.Form2.fplayer2.Movie)
-        Assert.Equal("file=" & folder & "/b.flv&skin=dangdang.swf&autostart=true&allowfullscreen=true", Forms.Form2.fplayer2.FlashVars)
+        Assert.Equal("file=" & folder.Replace("/", "%2F") & "%2Fb.flv&skin=dangdang.swf&autostart=true&allowfullscreen=true", Forms.Form2.fplayer2.FlashVars)
     End Sub
 
     <Fact>
@@ -45,10 +45,12 @@ Public Class PlayerTests
         video.NormalToolStripMenuItem.PerformClick()
         Assert.Equal(New Size(915, 692), video.Size)
         Assert.Equal(New Size(908, 617), video.fplayer2.Size)
+        Assert.False(video.TopMost)
 
         video.TamEkranToolStripMenuItem.PerformClick()
         GetType(Control).GetMethod("OnPreviewKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(video.fplayer2, {New PreviewKeyDownEventArgs(Keys.A)})
-        Assert.Equal(New Size(908, 604), video.fplayer2.Size)
+        Assert.Equal(New Size(908, 617), video.fplayer2.Size)
+        Assert.False(video.TopMost)
 
         video.AnaEkranToolStripMenuItem.PerformClick()
         Assert.True(video.IsDisposed)
@@ -77,9 +79,10 @@ Public Class PlayerTests
         Assert.False(Forms.Form6.player.Playing)
     End Sub
 
-    ' The playlist and the media player keep a default folder each, in their own file.
-    <Theory, InlineData("Form7", "/urlmedia2.txt"), InlineData("Form6", "/urlmedia.txt")>
+    ' The playlist and the media player keep a default folder each, in their own file in the user's settings.
+    <Theory, InlineData("Form7", "urlmedia2.txt"), InlineData("Form6", "urlmedia.txt")>
     Public Sub DefaultFolderIsSavedAndOpenedAgain(ByVal name As String, ByVal file As String)
+        file = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), file)
         Dim folder As String = NewFolder("a.swf")
         Dim window As Form = CallByName(Forms, name, CallType.Get)
         window.Show()

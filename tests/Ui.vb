@@ -67,7 +67,8 @@ Public MustInherit Class FormTest
         Forms.Form2 = Nothing
         Forms.Form6 = Nothing
         Forms.Form7 = Nothing
-        For Each folder As String In folders.Concat({"/urlmedia.txt", "/urlmedia2.txt"})
+        Dim settings As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
+        For Each folder As String In folders.Concat({settings & "/urlmedia.txt", settings & "/urlmedia2.txt"})
             If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True) Else IO.File.Delete(folder)
         Next
     End Sub

@@ -7,6 +7,8 @@ apt-get update -qq
 DEBIAN_FRONTEND=noninteractive apt-get install -y -qq mono-complete ca-certificates-mono openssl xvfb xauth >/dev/null
 dotnet build tests/FlashPlayer.Tests.vbproj
 export MAIL_LOG=$PWD/tests/bin/mail.txt
+# The user's settings folder, where the forms save their default folder, is kept apart for the tests.
+export XDG_CONFIG_HOME=$PWD/tests/bin/config && mkdir -p "$XDG_CONFIG_HOME"
 bash stubs/smtp/start.sh
 trap 'kill $(cat stubs/smtp/server.pid)' EXIT
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
