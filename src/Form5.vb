@@ -21,8 +21,6 @@ Public Class Form5
 
                 SMTP.Host = If(Environment.GetEnvironmentVariable("SMTP_HOST"), "mail.gmx.com")
 
-                Mesaj = New MailMessage
-
                 Mesaj.From = New MailAddress("sender@mail.example")
 
                 Mesaj.To.Add("owner@mail.example")
