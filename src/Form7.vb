@@ -9,9 +9,9 @@ Public Class Form7
     Private Sub FileListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileListBox1.SelectedIndexChanged
         Form2.Close()
 
-        Dim dpsX As String = LCase(Microsoft.VisualBasic.Right((FileListBox1.Path & "/" & FileListBox1.FileName), "3"))
-        If dpsX = "" Then
-        ElseIf dpsX = "swf" Or dpsX = "dcr" Then
+        Dim extension As String = LCase(Microsoft.VisualBasic.Right(FileListBox1.Path & "/" & FileListBox1.FileName, 3))
+        If extension = "" Then
+        ElseIf extension = "swf" Or extension = "dcr" Then
             Form1.P1.Visible = False
             Form1.fplayer.Playing = False
             Form1.fplayer.Stop()
@@ -22,10 +22,9 @@ Public Class Form7
             Form1.fplayer.Stop()
             Form2.Show()
             Form1.P1.Visible = False
-            Dim playerx As String = Application.StartupPath & "\player.swf"
             Form2.fplayer2.FlashVars = "file=" & Uri.EscapeDataString(FileListBox1.Path & "/" & FileListBox1.FileName) + "&skin=dangdang.swf&autostart=true&allowfullscreen=true"
 
-            Form2.fplayer2.LoadMovie(0, playerx)
+            Form2.fplayer2.LoadMovie(0, Application.StartupPath & "\player.swf")
         End If
 
     End Sub
