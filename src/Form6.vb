@@ -11,16 +11,13 @@ Public Class Form6
         Try
             Dim Fs2 As New FileStream(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "/urlmedia.txt", FileMode.Open)
             Using Sr2 As New StreamReader(Fs2)
-                Dim Temp As String
-                Dim SayId2 As Integer
+                Dim LineNumber As Integer
                 While Sr2.Peek <> -1
-                    SayId2 = SayId2 + 1
-                    If SayId2 = 1 Then
-                        Temp = Sr2.ReadLine
-                        DriveListBox1.Drive = Temp
+                    LineNumber = LineNumber + 1
+                    If LineNumber = 1 Then
+                        DriveListBox1.Drive = Sr2.ReadLine
                     Else
-                        Temp = Sr2.ReadLine
-                        DirListBox1.Path = Temp
+                        DirListBox1.Path = Sr2.ReadLine
                     End If
                 End While
                 FileListBox1.Path = DirListBox1.Path
@@ -69,16 +66,13 @@ Public Class Form6
         Try
             Dim Fs2 As New FileStream(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "/urlmedia.txt", FileMode.Open)
             Using Sr2 As New StreamReader(Fs2)
-                Dim Temp As String
-                Dim SayId2 As Integer
+                Dim LineNumber As Integer
                 While Sr2.Peek <> -1
-                    SayId2 = SayId2 + 1
-                    If SayId2 = 1 Then
-                        Temp = Sr2.ReadLine
-                        DriveListBox1.Drive = Temp
+                    LineNumber = LineNumber + 1
+                    If LineNumber = 1 Then
+                        DriveListBox1.Drive = Sr2.ReadLine
                     Else
-                        Temp = Sr2.ReadLine
-                        DirListBox1.Path = Temp
+                        DirListBox1.Path = Sr2.ReadLine
                     End If
                 End While
                 FileListBox1.Path = DirListBox1.Path
